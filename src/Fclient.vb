@@ -12,9 +12,6 @@ Public Class Fclient
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Public Sub SaveDataFile()
 
-        ' sprawdź czy jest cos do zapisania
-        If LVclient.Items.Count = 0 Then Exit Sub
-
         Dim i As Integer, linia As String
 
         ' otwarcie pliku do zapisu

@@ -229,19 +229,17 @@ Public Class Form1
         Dim si_ti, data_tmp As String
         Dim cnt As Integer
 
-        fname = "progwag\dane\pomiary.txt"
-
-        ' This return also skips LoadConfigFile and ApplyParamSettings, so settings are read only
-        ' when a data file already exists.
-        If File.Exists(fname) = False Then
-            Return
-        End If
-
         ' ################################################
         ' Odczyt parametrow stanowiska
 
         LoadConfigFile()
         ApplyParamSettings()
+
+        fname = "progwag\dane\pomiary.txt"
+
+        If File.Exists(fname) = False Then
+            Return
+        End If
 
         ' ################################################
         ' Odczyt pliku danych
@@ -296,8 +294,9 @@ Public Class Form1
         Dim cnt1, cnt2 As Integer
         Dim celi As String
 
-        ' With no rows nothing is written, so the file on disk keeps its previous contents.
+        ' With no rows the file is removed, so the next start begins empty.
         If LVdata.Items.Count = 0 Then
+            File.Delete("progwag\dane\pomiary.txt")
             Return
         End If
 
@@ -380,7 +379,7 @@ Public Class Form1
             Return
         End If
 
-        If MsgBox("Czy napewno usunąć pomiar '" & LVdata.Items(LVdata.SelectedIndices(0)).Text & "' ?", MsgBoxStyle.YesNo, "Usuń klienta") = MsgBoxResult.No Then
+        If MsgBox("Czy napewno usunąć pomiar '" & LVdata.Items(LVdata.SelectedIndices(0)).Text & "' ?", MsgBoxStyle.YesNo, "Usuń pomiar") = MsgBoxResult.No Then
             Return
         End If
 
@@ -418,7 +417,7 @@ Public Class Form1
 
     Private Sub CMdelete_MIdelete_all_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMdelete_MIdelete_all.Click
 
-        If MsgBox("Czy napewno usunąć wszystkie pomiary?", MsgBoxStyle.YesNo, "Usuń klienta") = MsgBoxResult.No Then
+        If MsgBox("Czy napewno usunąć wszystkie pomiary?", MsgBoxStyle.YesNo, "Usuń pomiar") = MsgBoxResult.No Then
             Return
         End If
 
@@ -434,7 +433,7 @@ Public Class Form1
             Return
         End If
 
-        If MsgBox("Czy napewno usunąć bieżący pomiar i wszystkie pomiary wcześniejsze?", MsgBoxStyle.YesNo, "Usuń klienta") = MsgBoxResult.No Then
+        If MsgBox("Czy napewno usunąć bieżący pomiar i wszystkie pomiary wcześniejsze?", MsgBoxStyle.YesNo, "Usuń pomiar") = MsgBoxResult.No Then
             Return
         End If
 
@@ -472,7 +471,7 @@ Public Class Form1
             Return
         End If
 
-        If MsgBox("Czy napewno usunąć bieżący pomiar i wszystkie pomiary późniejsze?", MsgBoxStyle.YesNo, "Usuń klienta") = MsgBoxResult.No Then
+        If MsgBox("Czy napewno usunąć bieżący pomiar i wszystkie pomiary późniejsze?", MsgBoxStyle.YesNo, "Usuń pomiar") = MsgBoxResult.No Then
             Return
         End If
 

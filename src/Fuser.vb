@@ -1,10 +1,6 @@
 Public Class Fuser
 
     Public Sub SaveDataFile()
-        ' With no operators nothing is written, so the file keeps its previous contents.
-        If LVuser.Items.Count = 0 Then
-            exit sub
-        end if
         Dim pos As Integer
         Dim value As String
         Try
@@ -98,7 +94,7 @@ Public Class Fuser
         if Lvuser.SelectedIndices.Count = 0 then
             MsgBox ("Nie wskazano żadnego operatora.", MsgBoxStyle.Exclamation, "Błąd!")
         else
-            if (MsgBox("Czy napewno usunąć materiał?", MsgBoxStyle.YesNo, "Usuń operatora") = MsgBoxResult.YES) then
+            if (MsgBox("Czy napewno usunąć operatora?", MsgBoxStyle.YesNo, "Usuń operatora") = MsgBoxResult.YES) then
                 Dim lItem As ListViewItem = Lvuser.Items(Lvuser.SelectedIndices(0))
                 LVuser.Items.Remove(lItem)
             end if
