@@ -14,13 +14,17 @@ Public Class Form1
 
     Private Sub Bconnect_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
+            SerialPort1.PortName = "COM" & gparam_rs_com
+            SerialPort1.BaudRate = gparam_rs_speed
             SerialPort1.Open()
+            SBconfig.Text = "Waga: " & SerialPort1.PortName & ", " & SerialPort1.BaudRate
         Catch exc As Exception
         End Try
     End Sub
 
     Private Sub Bdisconnect_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         SerialPort1.Close()
+        SBconfig.Text = "Brak połączenia z wagą (tryb symulacji)"
     End Sub
 
     Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
@@ -32,8 +36,22 @@ Public Class Form1
     Private Sub DoUpdate(ByVal s As Object, ByVal e As System.EventArgs)
 
         Dim cnt As Integer
+        Dim line, num As String
 
-     
+        ' Each line ended by the scale's CR LF is one reading; what follows the last one waits for
+        ' the next call.
+        ginput_str = ginput_str & SerialPort1.ReadExisting()
+        Do While InStr(ginput_str, CNEWLINE) > 0
+            line = Strings.Left(ginput_str, InStr(ginput_str, CNEWLINE) - 1)
+            ginput_str = Mid(ginput_str, InStr(ginput_str, CNEWLINE) + Len(CNEWLINE))
+            num = ""
+            For cnt = 1 To Len(line)
+                If InStr("0123456789-.,", Mid(line, cnt, 1)) > 0 Then num = num & Mid(line, cnt, 1)
+            Next
+            ' A line with no digit leaves the display as it is.
+            If num Like "*#*" Then Ldisplay.Text = przec2krop(num)
+        Loop
+
     End Sub
 
   
@@ -234,6 +252,7 @@ Public Class Form1
 
         LoadConfigFile()
         ApplyParamSettings()
+        Bconnect_Click(sender, e)
 
         fname = "progwag\dane\pomiary.txt"
 
@@ -354,6 +373,8 @@ Public Class Form1
             gparam_rs_speed = Fconfig.CBrs_speed.Text
 
             ApplyParamSettings()
+            Bdisconnect_Click(sender, e)
+            Bconnect_Click(sender, e)
 
         End If
 
