@@ -541,6 +541,9 @@ Public Class Form1
 
     Private Sub Bsend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bsend.Click
 
+        Dim idx_from, idx_to, cnt1, cnt2 As Integer
+        Dim celi As String
+
         If LVdata.SelectedIndices.Count = 0 Then
 
             MsgBox("Nie wskazano żadnego pomiaru.", MsgBoxStyle.Exclamation, "Błąd!")
@@ -573,6 +576,34 @@ Public Class Form1
             If Fsend2pc.RBsend_all.Checked = True Then
                 gparam_pc_send_rows = 3
             End If
+
+            Select Case gparam_pc_send_rows
+                Case 1
+                    idx_from = LVdata.SelectedIndices(0)
+                    idx_to = idx_from
+                Case 2
+                    idx_from = LVdata.SelectedIndices(0)
+                    idx_to = LVdata.Items.Count - 1
+                Case 3
+                    idx_from = 0
+                    idx_to = LVdata.Items.Count - 1
+            End Select
+
+            ' Each row is one line: table number, print flag, then the seven cells as SaveDataFile
+            ' writes them, all tab-separated.
+            Try
+                Using sw As New StreamWriter(gparam_pc_dir_name + "\" + FILE_WEIGHT, False, System.Text.Encoding.Default)
+                    For cnt2 = idx_from To idx_to
+                        celi = gparam_pc_table_num & vbTab & gparam_pc_default_print & vbTab & LVdata.Items(cnt2).Text
+                        For cnt1 = 1 To 6
+                            celi = celi + vbTab + LVdata.Items(cnt2).SubItems(cnt1).Text
+                        Next
+                        sw.WriteLine(celi)
+                    Next
+                End Using
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Błąd zapisu pliku (2)")
+            End Try
 
         End If
 
