@@ -32,3 +32,48 @@ Public Class PickerTests
                End Sub)
     End Sub
 End Class
+
+Public Class ListTests
+
+    <Fact>
+    Sub Operator_AddedPickedAndDeleted()
+        Ui.Run(Sub()
+                   WriteRows("1|t1|1||||")
+                   File.WriteAllLines(DATA_DIR & FILE_USER, {"Adam", "Zenon"})
+                   Dim f = Open()
+                   f.LVdata.Items(0).Selected = True
+                   Answer(Sub() f.Buser.PerformClick(), Sub(d) CType(d, Fuser).Badd.PerformClick(), Type("Marek"), Ok)
+                   Assert.Equal({"Adam", "Marek", "Zenon"}, File.ReadAllLines(DATA_DIR & FILE_USER))
+                   Assert.Equal({"1|t1|1|||Marek|"}, Rows())
+
+                   Dim seen = Answer(Sub() f.Buser.PerformClick(),
+                                     Sub(d)
+                                         CType(d, Fuser).LVuser.Items(0).Selected = True
+                                         CType(d, Fuser).Bdelete.PerformClick()
+                                     End Sub, Accept, Cancel)
+                   Assert.Equal("Usuń operatora|Czy napewno usunąć operatora?", seen(1))
+                   Assert.Equal({"Marek", "Zenon"}, File.ReadAllLines(DATA_DIR & FILE_USER))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub Client_AddedAndPicked_OrMissingPickShowsTheMessage()
+        Ui.Run(Sub()
+                   WriteRows("1|t1|1||||")
+                   File.WriteAllLines(DATA_DIR & FILE_CLIENT, {"Beta"})
+                   Dim f = Open()
+                   f.LVdata.Items(0).Selected = True
+                   Answer(Sub() f.Bclient.PerformClick(), Sub(d) CType(d, Fclient).Badd.PerformClick(), Type("Alfa"), Ok)
+                   Assert.Equal({"Alfa", "Beta"}, File.ReadAllLines(DATA_DIR & FILE_CLIENT))
+                   Assert.Equal({"1|t1|1||||Alfa"}, Rows())
+
+                   Dim seen = Answer(Sub() f.Bclient.PerformClick(),
+                                     Sub(d)
+                                         CType(d, Fclient).LVclient.SelectedItems.Clear()
+                                         d.DialogResult = DialogResult.OK
+                                     End Sub, Accept)
+                   Assert.Equal("Błąd!|Nie wskazano żadnego klienta.", seen(1))
+                   Assert.Equal({"1|t1|1||||Alfa"}, Rows())
+               End Sub)
+    End Sub
+End Class

@@ -33,15 +33,15 @@ Module Ui
         Return App.Forms.Form1
     End Function
 
-    ''' <summary>Runs act and answers the modal forms that it opens, in order, one reply each.
-    ''' Returns what each showed: a form's title, and a message box's text after it.</summary>
+    ''' <summary>Runs act and answers the modal forms that it opens, in order, one reply each, once the window
+    ''' manager has activated them. Returns what each showed: a form's title, and a message box's text after it.</summary>
     Function Answer(ByVal act As Action, ByVal ParamArray replies() As Action(Of Form)) As List(Of String)
         Dim seen As New List(Of String)
         Dim last As Form = Nothing
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    Dim top = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
-                                   If top Is Nothing OrElse top Is last Then Return
+                                   If top Is Nothing OrElse top Is last OrElse Form.ActiveForm IsNot top Then Return
                                    last = top
                                    Dim text = top.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                    seen.Add(top.Text & If(text Is Nothing, "", "|" & CStr(text.GetValue(top))))
