@@ -37,12 +37,18 @@ Module Ui
     ''' manager has activated them. Returns what each showed: a form's title, and a message box's text after it.</summary>
     Function Answer(ByVal act As Action, ByVal ParamArray replies() As Action(Of Form)) As List(Of String)
         Dim seen As New List(Of String)
-        Dim last As Form = Nothing
+        Dim last As Form = Nothing, active As Form = Nothing
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    Dim top = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
                                    If top Is Nothing OrElse top Is last OrElse Form.ActiveForm IsNot top Then Return
+                                   ' One tick more, so that the form's Activated handlers have run.
+                                   If active IsNot top Then
+                                       active = top
+                                       Return
+                                   End If
                                    last = top
+                                   active = Nothing
                                    Dim text = top.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                    seen.Add(top.Text & If(text Is Nothing, "", "|" & CStr(text.GetValue(top))))
                                    If seen.Count > replies.Length Then
