@@ -16,10 +16,7 @@ Public Class ConfigTests
                    Assert.Equal(172, f.LVdata.Columns(1).Width)
                    Assert.Equal(72.0F, f.Ldisplay.Font.Size)
                    Assert.Equal(115, f.Pdisplay.Height)
-                   Dim until = Now.AddSeconds(5)
-                   Do While f.Width < Screen.PrimaryScreen.WorkingArea.Width AndAlso Now < until
-                       Application.DoEvents()
-                   Loop
+                   WaitFor(Function() f.Width >= Screen.PrimaryScreen.WorkingArea.Width)
                    Assert.InRange(f.Width, Screen.PrimaryScreen.WorkingArea.Width, Integer.MaxValue)
                    f.CMdisplay_MIclose.PerformClick()
                    Dim saved = File.ReadAllLines(DATA_DIR & FILE_CONFIG)

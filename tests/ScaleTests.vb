@@ -4,10 +4,7 @@ Public Class ScaleTests
 
     ''' <summary>Raises SerialPort1.DataReceived, which Mono never raises itself, once the port holds count bytes.</summary>
     Sub Receive(ByVal port As SerialPort, ByVal count As Integer)
-        Dim until = Now.AddSeconds(10)
-        Do While port.BytesToRead < count AndAlso Now < until
-            Threading.Thread.Sleep(20)
-        Loop
+        WaitFor(Function() port.BytesToRead >= count)
         Dim args = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance,
                                             Nothing, New Object() {SerialData.Chars}, Nothing)
         GetType(SerialPort).GetMethod("OnDataReceived", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing,
@@ -26,10 +23,7 @@ Public Class ScaleTests
                    Dim scale = Process.Start(New ProcessStartInfo("bash", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/scale.sh") & " 1") With {
                                              .UseShellExecute = False, .RedirectStandardInput = True, .WorkingDirectory = Directory.GetCurrentDirectory()})
                    Try
-                       Dim until = Now.AddSeconds(10)
-                       Do Until File.Exists("COM1") OrElse Now > until
-                           Threading.Thread.Sleep(20)
-                       Loop
+                       WaitFor(Function() File.Exists("COM1"))
                        f = Open()
                        Assert.Equal("Waga: COM1, 2400", f.SBconfig.Text)
                        Dim send = Sub(text As String, count As Integer)

@@ -27,6 +27,15 @@ Module Ui
         If failure IsNot Nothing Then Throw New Exception(failure.ToString())
     End Sub
 
+    ''' <summary>Lets the window's events run until done() holds, 10 seconds at the most.</summary>
+    Sub WaitFor(ByVal done As Func(Of Boolean))
+        Dim until = Now.AddSeconds(10)
+        Do Until done() OrElse Now > until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
     ''' <summary>Form1's default instance, shown as the program shows it.</summary>
     Function Open() As Form1
         App.Forms.Form1.Show()
