@@ -28,15 +28,19 @@ Public Class Form1
     End Sub
 
     Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
-        ' DataReceived runs on a serial port thread, so Invoke hands the work to the UI thread
-        ' before any control is touched. The port thread waits until DoUpdate returns.
-        Me.Invoke(New EventHandler(AddressOf DoUpdate))
+        ' DataReceived runs on a serial port thread, so BeginInvoke hands the work to the UI thread
+        ' before any control is touched. The port thread does not wait for DoUpdate, since closing
+        ' the port on the UI thread waits for the port thread.
+        Me.BeginInvoke(New EventHandler(AddressOf DoUpdate))
     End Sub
 
     Private Sub DoUpdate(ByVal s As Object, ByVal e As System.EventArgs)
 
         Dim cnt As Integer
         Dim line, num As String
+
+        ' The port may have been closed since DataReceived handed this over; ReadExisting would throw.
+        If SerialPort1.IsOpen = False Then Return
 
         ' Each line ended by the scale's CR LF is one reading; what follows the last one waits for
         ' the next call.

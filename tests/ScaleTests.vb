@@ -30,6 +30,7 @@ Public Class ScaleTests
                                       scale.StandardInput.Write(text)
                                       scale.StandardInput.Flush()
                                       Receive(f.SerialPort1, count)
+                                      Application.DoEvents()
                                   End Sub
                        send("  -12,5kg" & vbLf, 11)
                        Assert.Equal("-12.5", f.Ldisplay.Text)
@@ -39,6 +40,23 @@ Public Class ScaleTests
                        Assert.Equal("987.6", f.Ldisplay.Text)
                        f.Badd_weight.PerformClick()
                        Assert.Equal("987.6", f.LVdata.Items(0).SubItems(2).Text)
+
+                       ' The port raises DataReceived on a thread of its own, and closing the port waits for that thread
+                       ' (Mono's Close does not, so the test waits as Close would): the handler must not wait for the UI.
+                       scale.StandardInput.Write("55" & vbLf)
+                       scale.StandardInput.Flush()
+                       WaitFor(Function() f.SerialPort1.BytesToRead >= 4)
+                       Dim portThread As New Threading.Thread(Sub()
+                                                                  Try
+                                                                      Receive(f.SerialPort1, 0)
+                                                                  Catch
+                                                                  End Try
+                                                              End Sub) With {.IsBackground = True}
+                       portThread.Start()
+                       Assert.True(portThread.Join(5000), "DataReceived waited for the UI thread")
+                       f.SerialPort1.Close()
+                       Application.DoEvents()
+                       Assert.Equal("987.6", f.Ldisplay.Text)
                    Finally
                        scale.Kill()
                    End Try
