@@ -33,7 +33,7 @@ Public Class Fmaterial
         End If
 
         Try
-            Using sr As New IO.StreamReader(DATA_DIR & FILE_MATERIAL, False)
+            Using sr As New IO.StreamReader(DATA_DIR & FILE_MATERIAL, System.Text.Encoding.Default, False)
                 Dim li As ListViewItem
                 Dim value As String
                 Do

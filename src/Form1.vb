@@ -268,7 +268,7 @@ Public Class Form1
         ' Odczyt pliku danych
         Try
 
-            Using sr As New StreamReader(fname, False)
+            Using sr As New StreamReader(fname, System.Text.Encoding.Default, False)
 
                 Do
 

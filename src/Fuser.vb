@@ -33,7 +33,7 @@ Public Class Fuser
         End If
 
         Try
-            Using sr As New IO.StreamReader("progwag\dane\operatorzy.txt", False) 
+            Using sr As New IO.StreamReader("progwag\dane\operatorzy.txt", System.Text.Encoding.Default, False) 
                 Dim li As ListViewItem
                 Dim value As String
                 do

@@ -166,7 +166,7 @@ Module my_fun
         If File.Exists(DATA_DIR & FILE_CONFIG) = False Then Exit Sub
 
         Try
-            Using sreadconfig As New StreamReader(DATA_DIR & FILE_CONFIG, False)
+            Using sreadconfig As New StreamReader(DATA_DIR & FILE_CONFIG, System.Text.Encoding.Default, False)
                 With sreadconfig
 
                     Do
