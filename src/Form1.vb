@@ -308,7 +308,8 @@ Public Class Form1
 
         End Try
 
-        LVdata.EnsureVisible(LVdata.Items.Count - 1)
+        ' An empty file leaves no row to show.
+        If LVdata.Items.Count > 0 Then LVdata.EnsureVisible(LVdata.Items.Count - 1)
 
     End Sub
 
