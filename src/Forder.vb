@@ -1,6 +1,6 @@
 Public Class Forder
 
-    Private Sub Fwz_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Forder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' OK fills whatever width Cancel leaves.
         Me.Bcancel.Width = Me.Width / 2
         Me.TBentry.Text = ""

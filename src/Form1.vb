@@ -360,7 +360,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Bconfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMdisplay_MIconfig.Click
+    Private Sub CMdisplay_MIconfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMdisplay_MIconfig.Click
 
         If Fconfig.ShowDialog() = Windows.Forms.DialogResult.OK Then
 

@@ -16,7 +16,7 @@ Public Class Fuser
 
     end Sub
 
-    Private Sub Fmaterial_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Fuser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Cancel gets half the width left beside the + and X buttons; OK fills the rest.
         Bcancel.Width = (Me.Width - (Badd.Width + Bdelete.Width))/ 2
         CBapply_to.SelectedIndex = gparam_change_apply_to
