@@ -106,7 +106,7 @@ Public Class Fclient
             If LVclient.Items.Count > 1 Then
 
                 ' czy istniejace pozycje sa przed nowa pozycja
-                Do While CBool(LVclient.Items(X).Text < nazwa) : X += 1
+                Do While LVclient.Items(X).Text < nazwa : X += 1
                 Loop
 
                 ' jesli jest nowa pozycja przed istniejacymi

@@ -116,7 +116,6 @@ Public Class Form1
     Private Sub BClient_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Bclient.Click
 
         Dim cnt As Integer
-        Dim idx_from, idx_to As Integer
 
         If LVdata.SelectedIndices.Count = 0 Then
 
@@ -620,7 +619,6 @@ Public Class Form1
     Private Sub Bmaterial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bmaterial.Click
 
         Dim cnt As Integer
-        Dim idx_from, idx_to As Integer
 
         If LVdata.SelectedIndices.Count = 0 Then
 
@@ -723,7 +721,6 @@ Public Class Form1
     Private Sub Buser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buser.Click
 
         Dim cnt As Integer
-        Dim idx_from, idx_to As Integer
 
         If LVdata.SelectedIndices.Count = 0 Then
 
@@ -827,7 +824,6 @@ Public Class Form1
     Private Sub Border_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Border.Click
 
         Dim cnt As Integer
-        Dim idx_from, idx_to As Integer
 
         If LVdata.SelectedIndices.Count = 0 Then
 
