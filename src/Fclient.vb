@@ -18,7 +18,7 @@ Public Class Fclient
         Try
             ' False overwrites the file. The relative path depends on the current directory, and
             ' Encoding.Default must match the reader in Fclient_Load.
-            Using sw As New System.IO.StreamWriter("progwag\dane\klienci.txt", False, System.Text.Encoding.Default)
+            Using sw As New System.IO.StreamWriter(DATA_DIR & FILE_CLIENT, False, System.Text.Encoding.Default)
                 For i = 0 To LVclient.Items.Count - 1
 
                     ' pobranie klienta
@@ -53,7 +53,7 @@ Public Class Fclient
         LVclient.Items.Clear()
 
         ' Powstanie pliku nie musi nastapić od razu
-        If Not System.IO.File.Exists("progwag\dane\klienci.txt") Then Exit Sub
+        If Not System.IO.File.Exists(DATA_DIR & FILE_CLIENT) Then Exit Sub
 
         ' otwarcie i odczyt pliku (1)
         Dim linia As String
@@ -61,7 +61,7 @@ Public Class Fclient
             Dim LI As System.Windows.Forms.ListViewItem
             ' Byte order mark detection is off, so lines are always read in the same ANSI encoding
             ' they were written in.
-            Using sr As New System.IO.StreamReader("progwag\dane\klienci.txt", System.Text.Encoding.Default, False)
+            Using sr As New System.IO.StreamReader(DATA_DIR & FILE_CLIENT, System.Text.Encoding.Default, False)
                 Do
                     ' przydział pozycji LI
                     LI = New System.Windows.Forms.ListViewItem

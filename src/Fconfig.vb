@@ -5,7 +5,7 @@ Public Class Fconfig
 
     Private Sub Fconfig_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Lversion.Text = "wersja: 1.0"
+        Lversion.Text = "wersja: " & VER
         ' Bok fills the rest, so a 240-wide form gives each button 120.
         Bcancel.Width = Me.Width / 2
 

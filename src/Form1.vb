@@ -235,12 +235,12 @@ Public Class Form1
 
         ' Drops the trailing backslash, giving "progwag\dane". The path is relative to the current
         ' directory.
-        dirpath = Strings.Left("progwag\dane\", Len("progwag\dane\") - 1)
+        dirpath = Strings.Left(DATA_DIR, Len(DATA_DIR) - 1)
         If Directory.Exists(dirpath) = False Then
             MsgBox("Tworzę katalog z danymi: " & _
-                "progwag\dane\", _
+                DATA_DIR, _
                 MsgBoxStyle.Information, "Informacja")
-            Directory.CreateDirectory("progwag\dane\")
+            Directory.CreateDirectory(DATA_DIR)
         End If
 
         ' ################################################
@@ -257,7 +257,7 @@ Public Class Form1
         ApplyParamSettings()
         Bconnect_Click(sender, e)
 
-        fname = "progwag\dane\pomiary.txt"
+        fname = DATA_DIR & FILE_WEIGHT
 
         If File.Exists(fname) = False Then
             Return
@@ -319,7 +319,7 @@ Public Class Form1
 
         ' With no rows the file is removed, so the next start begins empty.
         If LVdata.Items.Count = 0 Then
-            File.Delete("progwag\dane\pomiary.txt")
+            File.Delete(DATA_DIR & FILE_WEIGHT)
             Return
         End If
 
@@ -328,7 +328,7 @@ Public Class Form1
             ' False overwrites the file. Each row becomes one line of seven tab-separated fields
             ' in the system ANSI code page: number, time, weight, then four cells that may be
             ' empty.
-            Using sw As New StreamWriter("progwag\dane\pomiary.txt", False, System.Text.Encoding.Default)
+            Using sw As New StreamWriter(DATA_DIR & FILE_WEIGHT, False, System.Text.Encoding.Default)
 
                 With sw
 

@@ -4,7 +4,7 @@ Public Class Fuser
         Dim pos As Integer
         Dim value As String
         Try
-            Using sw As New IO.StreamWriter("progwag\dane\operatorzy.txt", False, System.Text.Encoding.Default)
+            Using sw As New IO.StreamWriter(DATA_DIR & FILE_USER, False, System.Text.Encoding.Default)
                 For pos = 0 To LVuser.Items.Count - 1
                     value = LVuser.Items.Item(pos).Text
                     sw.WriteLine(value)
@@ -28,12 +28,12 @@ Public Class Fuser
 
 
         LVuser.Items.Clear()
-        If Not IO.File.Exists("progwag\dane\operatorzy.txt") Then
+        If Not IO.File.Exists(DATA_DIR & FILE_USER) Then
             Return
         End If
 
         Try
-            Using sr As New IO.StreamReader("progwag\dane\operatorzy.txt", System.Text.Encoding.Default, False) 
+            Using sr As New IO.StreamReader(DATA_DIR & FILE_USER, System.Text.Encoding.Default, False) 
                 Dim li As ListViewItem
                 Dim value As String
                 do
