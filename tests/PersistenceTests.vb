@@ -1,4 +1,4 @@
-Public Class FaultTests
+Public Class PersistenceTests
 
     <Fact>
     Sub Settings_AreReadAndAppliedAtEveryStartEvenWithNoReadings()
